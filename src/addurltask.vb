@@ -59,6 +59,7 @@ Public Class addurltask
     ''' </summary>
     Public Function ScanFavorites(ByVal folderName As String) As Collection
         Dim result As New Collection
+        If Not IO.Directory.Exists(folderName) Then Return result
         For Each fileName As String In My.Computer.FileSystem.GetFiles( _
            folderName, FileIO.SearchOption.SearchAllSubDirectories, "*.url")
             Try

@@ -122,6 +122,30 @@ Public Class duck
     End Sub
 
     ''' <summary>
+    ''' Moves the duck by m_Dx and m_Dy, turning back at each edge of the sky and at the ground, with
+    ''' the image that faces its way.
+    ''' </summary>
+    Private Sub tmrMoveBall_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim maxx As Integer = sky.ClientSize.Width - fly.Width
+        Dim maxy As Integer = sky.ClientSize.Height - ground.ClientSize.Height - fly.Height
+        m_X += m_Dx
+        m_Y += m_Dy
+        If m_X < 0 Or m_X > maxx Then
+            m_Dx = -m_Dx
+            m_X = Math.Max(0, Math.Min(m_X, maxx))
+        End If
+        If m_Y < 0 Or m_Y > maxy Then
+            m_Dy = -m_Dy
+            m_Y = Math.Max(0, Math.Min(m_Y, maxy))
+        End If
+        If (m_Dx > 0) <> (direction = 1) Then
+            direction = If(m_Dx > 0, 1, 0)
+            fly.Image = If(direction = 1, My.Resources.duck2, My.Resources.duck)
+        End If
+        Me.Invalidate()
+    End Sub
+
+    ''' <summary>
     ''' The duck is only moved here, so position changes need Invalidate to show.
     ''' </summary>
     Private Sub Form1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint

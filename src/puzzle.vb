@@ -12,6 +12,21 @@ Public Class puzzle
     Private Offset As Point
     Public pimg As String = "pturtle" 'image Name from puzzle images form
 
+    ''' <summary>
+    ''' Starts a drag: the piece leaves its panel or grid cell for the form, in front, and keeps the
+    ''' point where it was grabbed under the cursor.
+    ''' </summary>
+    Private Sub pbMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim pb As PictureBox = CType(sender, PictureBox)
+        Dim onform As Point = Me.PointToClient(pb.Parent.PointToScreen(pb.Location))
+        Me.Offset = New Point(-e.X, -e.Y)
+        pb.Parent.Controls.Remove(pb)
+        Me.Controls.Add(pb)
+        pb.Location = onform
+        pb.BringToFront()
+        pb.Capture = True
+    End Sub
+
     Private Sub pbMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim p As Point = Me.PointToClient(Control.MousePosition)
@@ -308,6 +323,7 @@ Public Class puzzle
                 Me.hpnl1.Left = tblpieces.Left - hpnl1.Width
                 Me.hpnl2.Left = tblpieces.Right
                 Me.Timer1.Start()
+                Me.Timer2.Start()
             End If
         End If
 

@@ -13,7 +13,7 @@ Namespace mainns
         Public Sub New()
             MyBase.New()
             MyBase.EnableVisualStyles = True
-            MyBase.MainForm = New acmain
+            MyBase.MainForm = My.Forms.acmain
             MyBase.IsSingleInstance = True
         End Sub
 

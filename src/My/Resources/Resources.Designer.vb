@@ -149,6 +149,15 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  Looks up a localized string similar to What&apos;s new in version 1.0.
+        '''</summary>
+        Friend ReadOnly Property changelog() As String
+            Get
+                Return ResourceManager.GetString("changelog", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
         '''  Looks up a localized resource of type System.IO.UnmanagedMemoryStream similar to System.IO.MemoryStream.
         '''</summary>
         Friend ReadOnly Property churchbell() As System.IO.UnmanagedMemoryStream
