@@ -1,0 +1,138 @@
+Public Class createalarmtests
+
+    <Fact>
+    Sub create_saves_an_alarm_that_managealarms_lists()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim url = My.Forms.addurltask
+                whenshown(url, Sub()
+                                   url.combourl.Text = "example.org/morning"
+                                   url.OK_Button.PerformClick()
+                               End Sub)
+                whenshown(dialog, Sub()
+                                      dialog.txtname.Text = "Work"
+                                      dialog.nudhour.Value = 6
+                                      dialog.nudmin.Value = 45
+                                      dialog.cboampm.SelectedIndex = 1
+                                      dialog.chkMon.Checked = True
+                                      dialog.chkThu.Checked = True
+                                      dialog.cbosound.SelectedItem = "birds"
+                                      dialog.chkmarquee.Checked = True
+                                      dialog.txtmarquee.Text = "Get up"
+                                      dialog.cpmarquee.SelectedText = "Blue"
+                                      dialog.chkpuzzle.Checked = True
+                                      dialog.pimg = "phippo"
+                                      dialog.bttnaddurl.PerformClick()
+                                      dialog.bttnsave.PerformClick()
+                                  End Sub)
+                My.Forms.acmain.tsbcreatealarm.PerformClick()
+                Dim saved = My.Settings.acalarms.alarms.Single
+                Assert.Equal("Work", saved.name)
+                Assert.Equal(New TimeSpan(18, 45, 0), saved.time.TimeOfDay)
+                Assert.Equal({"Mon", "Thu"}, saved.days)
+                Assert.Equal("birds", saved.asound)
+                Assert.Equal("Blue", saved.marqueecolor)
+                Assert.Equal("phippo", saved.puzzleimage)
+                Assert.Equal("http://example.org/morning", saved.tasks.Single.location)
+                Assert.Equal("url", saved.tasks.Single.type)
+                Dim rows = listed()
+                Assert.Equal({"Work", "Yes", New Date(1, 1, 1, 18, 45, 0).ToShortTimeString, "Yes", "Mon,Thu"}, rows.Single)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub edit_changes_the_alarm_in_place()
+        run(Sub()
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {alarm("first", Today.AddHours(7), "Mon"), alarm("second", Today.AddHours(8), "Tue")}}
+                Dim dialog = My.Forms.createalarm
+                whenshown(dialog, Sub()
+                                      Assert.Equal("second", dialog.txtname.Text)
+                                      dialog.txtname.Text = "changed"
+                                      dialog.chkWed.Checked = True
+                                      dialog.bttnsave.PerformClick()
+                                  End Sub)
+                Dim rows = listed(Sub(manage)
+                                      manage.lvalarms.Items(1).Selected = True
+                                      manage.ToolStripButton2.PerformClick()
+                                  End Sub)
+                Assert.Equal({"first", "changed"}, rows.Select(Function(r) r(0)))
+                Assert.Equal("Tue,Wed", rows(1)(4))
+                Assert.False(My.Forms.createalarm.editing)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub clone_adds_a_copy()
+        run(Sub()
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {alarm("first", Today.AddHours(7), "Mon")}}
+                Dim dialog = My.Forms.createalarm
+                whenshown(dialog, Sub() dialog.bttnsave.PerformClick())
+                Dim rows = listed(Sub(manage)
+                                      manage.lvalarms.Items(0).Selected = True
+                                      manage.ToolStripButton5.PerformClick()
+                                  End Sub)
+                Assert.Equal(2, rows.Count)
+                Assert.Equal(rows(0), rows(1))
+                Assert.NotSame(My.Settings.acalarms.alarms(0), My.Settings.acalarms.alarms(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub a_repeating_alarm_with_no_day_is_refused()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim shown As List(Of String) = Nothing
+                whenshown(dialog, Sub()
+                                      shown = messages(Sub() dialog.bttnsave.PerformClick())
+                                      Assert.True(dialog.Visible)
+                                      dialog.bttncancel.PerformClick()
+                                  End Sub)
+                dialog.ShowDialog()
+                Assert.Equal("Alarm", shown.Single)
+                Assert.Null(My.Settings.acalarms)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub a_recording_is_saved_as_a_playable_wave_and_becomes_the_sound()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim recorder = My.Forms.recordalm
+                Dim file As String = Nothing
+                whenshown(recorder, Sub()
+                                        recorder.brecord.PerformClick()
+                                        wait(500)
+                                        recorder.bstop.PerformClick()
+                                        file = recorder.recfilename
+                                        recorder.bok.PerformClick()
+                                    End Sub)
+                whenshown(dialog, Sub()
+                                      dialog.bttnrecord.PerformClick()
+                                      Assert.True(dialog.rbrecord.Checked)
+                                      Assert.Equal(file, dialog.txtfile.Text)
+                                      dialog.bttncancel.PerformClick()
+                                  End Sub)
+                dialog.ShowDialog()
+                Dim player As New Media.SoundPlayer(file)
+                player.Load()
+                Assert.InRange(New IO.FileInfo(file.Replace("\", "/")).Length, 44 + 3000, 44 + 8000)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The rows that managealarms shows, after the action on it.
+    ''' </summary>
+    Private Function listed(Optional ByVal action As Action(Of managealarms) = Nothing) As List(Of String())
+        Dim manage = My.Forms.managealarms
+        Dim rows As New List(Of String())
+        whenshown(manage, Sub()
+                              If action IsNot Nothing Then action(manage)
+                              For Each item As ListViewItem In manage.lvalarms.Items
+                                  rows.Add(item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray)
+                              Next
+                              manage.ToolStripButton4.PerformClick()
+                          End Sub)
+        manage.ShowDialog()
+        Return rows
+    End Function
+End Class

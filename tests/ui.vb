@@ -1,0 +1,85 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test as the program runs: on a UI thread of its own, so that the forms' default
+''' instances are new, and with no alarms saved.
+''' </summary>
+Module ui
+    Sub run(ByVal test As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException, True)
+                                    My.Settings.acalarms = Nothing
+                                    My.Settings.tempalarms = Nothing
+                                    My.Settings.hints = False
+                                    test()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' Does the action once the form is shown and waits for input, as a user would in a modal dialog.
+    ''' </summary>
+    Sub whenshown(ByVal form As Form, ByVal action As Action)
+        AddHandler form.Shown, Sub() form.BeginInvoke(action)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the message boxes that the action shows and returns their captions.
+    ''' </summary>
+    Function messages(ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name = "MessageBoxForm" Then
+                                       seen.Add(f.Text)
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+        Return seen
+    End Function
+
+    Sub wait(ByVal milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Do While Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Calls a handler or reads a field that the form keeps to itself.
+    ''' </summary>
+    Function invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Function
+
+    Function field(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    Sub setfield(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
+    End Sub
+
+    Function alarm(ByVal name As String, ByVal time As Date, ByVal ParamArray days() As String) As ctalarm
+        Return New ctalarm With {.name = name, .enabled = True, .time = time, .days = days, .repeat = days.Length > 0,
+                                 .adate = time.Date, .asound = "ding", .volume = 50, .snooze = True, .snoozedur = 5,
+                                 .snoozerep = 2, .marqueecolor = "Red", .puzzleimage = "random", .tasks = New List(Of ctalarm.taskstruct)}
+    End Function
+End Module
