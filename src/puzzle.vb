@@ -52,6 +52,7 @@ Public Class puzzle
 
         ' Each piece is wrapped in its own panel. pbMouseUp finds a free slot by looking for a
         ' panel with no child.
+        ' Each panel is given its cell, where pbMouseUp looks it up with GetControlFromPosition.
         For i = 1 To 6
 
             Dim indx As Integer = objRandom.Next(0, availPbs.Count)
@@ -63,7 +64,7 @@ Public Class puzzle
             pnl.Margin = New Padding(0)
             pnl.Controls.Add(p)
             pnl.Location = New Point(0, 0)
-            Me.tblpieces.Controls.Add(pnl)
+            Me.tblpieces.Controls.Add(pnl, i - 1, 0)
             availPbs.RemoveAt(indx)
         Next
         remainPb = Nothing
