@@ -121,9 +121,13 @@ Public Class acmain
 
     Private Sub soundloop(ByVal wav As Byte(), ByVal level As Integer, ByVal fadein As Boolean, ByVal autovol As Boolean, ByVal loopsound As Boolean)
         Dim first As Boolean = True
+        Dim length As Double = (wav.Length - 44) * 1000 / BitConverter.ToInt32(wav, 28)
         Do
             player.Stream = New IO.MemoryStream(scalewave(wav, level, fadein And first))
+            Dim started As Date = Now
             player.PlaySync()
+            ' A device that takes the sound faster than it plays it still hears it at its pace.
+            Thread.Sleep(CInt(Math.Max(0, length - (Now - started).TotalMilliseconds)))
             first = False
             If autovol Then level = Math.Min(100, level + 10)
         Loop While sounding And loopsound
@@ -221,7 +225,7 @@ Public Class acmain
         stopring()
         Dim copy As ctalarm = ringing
         If Not ringing.snoozing Then
-            If My.Settings.tempalarms Is Nothing Then My.Settings.tempalarms = New alist With {.alarms = New List(Of ctalarm)}
+            If My.Settings.tempalarms Is Nothing Then My.Settings.tempalarms = New alist
             copy = ringing.Clone()
             copy.snoozing = True
             copy.repeat = False

@@ -84,8 +84,9 @@ End Class
 
 Public Class alist
     ''' <summary>
-    ''' Alarms are written inline as repeated elements, with no wrapping list element.
+    ''' Alarms are written inline as repeated elements, with no wrapping list element. An empty list
+    ''' writes no element, so the list starts empty for reading it back.
     ''' </summary>
     <System.Xml.Serialization.XmlElement(GetType(ctalarm))> _
-    Public alarms As List(Of ctalarm)
+    Public alarms As New List(Of ctalarm)
 End Class

@@ -123,7 +123,6 @@ Partial Class createalarm
         '
         Me.nudhour.Location = New System.Drawing.Point(10, 22)
         Me.nudhour.Size = New System.Drawing.Size(45, 20)
-        Me.nudhour.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudhour.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.nudhour.Value = New Decimal(New Integer() {7, 0, 0, 0})
         Me.nudhour.Name = "nudhour"
@@ -254,7 +253,7 @@ Partial Class createalarm
         'cbosound
         '
         Me.cbosound.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cbosound.Location = New System.Drawing.Point(95, 18)
+        Me.cbosound.Location = New System.Drawing.Point(110, 18)
         Me.cbosound.Size = New System.Drawing.Size(150, 21)
         Me.cbosound.Name = "cbosound"
         Me.grpsound.Controls.Add(Me.cbosound)
@@ -270,8 +269,8 @@ Partial Class createalarm
         'txtfile
         '
         Me.txtfile.ReadOnly = True
-        Me.txtfile.Location = New System.Drawing.Point(95, 44)
-        Me.txtfile.Size = New System.Drawing.Size(300, 20)
+        Me.txtfile.Location = New System.Drawing.Point(110, 44)
+        Me.txtfile.Size = New System.Drawing.Size(285, 20)
         Me.txtfile.Name = "txtfile"
         Me.grpsound.Controls.Add(Me.txtfile)
         '
@@ -293,7 +292,7 @@ Partial Class createalarm
         '
         'bttnrecord
         '
-        Me.bttnrecord.Location = New System.Drawing.Point(95, 69)
+        Me.bttnrecord.Location = New System.Drawing.Point(110, 69)
         Me.bttnrecord.Size = New System.Drawing.Size(80, 23)
         Me.bttnrecord.Text = "Record..."
         Me.bttnrecord.Name = "bttnrecord"
@@ -331,7 +330,7 @@ Partial Class createalarm
         Me.tbvolume.Maximum = 100
         Me.tbvolume.TickFrequency = 10
         Me.tbvolume.Value = 80
-        Me.tbvolume.Location = New System.Drawing.Point(95, 98)
+        Me.tbvolume.Location = New System.Drawing.Point(110, 98)
         Me.tbvolume.Size = New System.Drawing.Size(200, 26)
         Me.tbvolume.Name = "tbvolume"
         Me.grpsound.Controls.Add(Me.tbvolume)

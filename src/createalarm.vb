@@ -124,7 +124,7 @@ Public Class createalarm
             alarm.tasks.Add(New ctalarm.taskstruct With {.name = lvi.Text, .location = CStr(lvi.Tag), .type = lvi.Name, .nosnooze = lvi.Checked})
         Next
 
-        If My.Settings.acalarms Is Nothing Then My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm)}
+        If My.Settings.acalarms Is Nothing Then My.Settings.acalarms = New alist
         If editing Then
             ' The link to a snoozed copy stays with the edited alarm.
             alarm.tempidx = My.Settings.acalarms.alarms(editidx).tempidx
