@@ -14,7 +14,7 @@ Public Class newversion
 
     Private Sub bttnupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnupdate.Click
         'Download installer file (new version) and save it to Temp folder
-        Dim downloadloc As New Uri("https://www.vendor.example/securedownloads/ctimerdx.exe")
+        Dim downloadloc As New Uri(My.Settings.updateserver & "securedownloads/ctimerdx.exe")
         Client.DownloadFileAsync(downloadloc, My.Computer.FileSystem.SpecialDirectories.Temp.ToString & "\" & "awesome.exe")
 
         Me.Cancel_Button.Enabled = False
