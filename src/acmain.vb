@@ -176,7 +176,6 @@ Public Class acmain
     End Sub
 
     Private Sub tsbalarmoff2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbalarmoff2.Click
-        If ringing Is Nothing Then Exit Sub
         If ringing.puzzle Then
             ' The puzzle can only be closed once it is solved, which enables its close button.
             Dim pz As puzzle = puzzle
@@ -221,7 +220,6 @@ Public Class acmain
     ''' a positive tempidx with it. The copy's snoozerep counts the snoozes left.
     ''' </summary>
     Private Sub tsbsnooze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbsnooze.Click
-        If ringing Is Nothing OrElse Not ringing.snooze OrElse ringing.snoozerep <= 0 Then Exit Sub
         stopring()
         Dim copy As ctalarm = ringing
         If Not ringing.snoozing Then
