@@ -8,7 +8,7 @@ Public Class acmaintests
                 Assert.Same(My.Forms.acmain, main)
                 main.Show()
                 wait(1200)
-                Assert.Equal(Format(Now, "hh:mm tt"), My.Forms.acmain.lblclock.Text)
+                Assert.Contains(My.Forms.acmain.lblclock.Text, {Format(Now, "hh:mm tt"), Format(Now.AddSeconds(-2), "hh:mm tt")})
                 Assert.False(My.Forms.acmain.tsbalarmoff2.Enabled)
                 main.Dispose()
             End Sub)

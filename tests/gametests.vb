@@ -49,6 +49,8 @@ Public Class gametests
                 Dim maxx As Integer = dk.sky.ClientSize.Width - dk.fly.Width
                 setfield(dk, "m_X", maxx - 5)
                 setfield(dk, "m_Y", 50)
+                setfield(dk, "m_Dx", 20)
+                setfield(dk, "m_Dy", 10)
                 invoke(dk, "tmrMoveBall_Tick", dk, EventArgs.Empty)
                 Assert.Equal(-20, field(dk, "m_Dx"))
                 wait(50)
