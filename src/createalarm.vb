@@ -98,6 +98,7 @@ Public Class createalarm
         End If
         alarm.name = txtname.Text
         alarm.enabled = chkenabled.Checked
+        ' The hour field starts at 0 so that a typed leading zero is taken; 0 and 12 are twelve o'clock.
         alarm.time = Today.AddHours(nudhour.Value Mod 12 + 12 * cboampm.SelectedIndex).AddMinutes(nudmin.Value)
         alarm.repeat = chkrepeat.Checked
         alarm.adate = dtpdate.Value.Date
