@@ -7,6 +7,7 @@ Public Class acmain
 
     Dim ringing As ctalarm 'the alarm that sounds now, or Nothing
     Dim lastcheck As Date 'the minute the alarms were last checked
+    Dim waiting As New List(Of ctalarm) 'due alarms that wait for the one that sounds
     Dim mq As marquee
     Dim player As New SoundPlayer()
     Dim sounding As Boolean
@@ -29,6 +30,13 @@ Public Class acmain
         lblclock.BackColor = My.Settings.bgcolor
     End Sub
 
+    ''' <summary>
+    ''' The window manager forgets "always on top" while the window is hidden.
+    ''' </summary>
+    Private Sub acmain_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Visible AndAlso TopMost Then TopMost = False : TopMost = True
+    End Sub
+
     Private Sub tmrclock_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrclock.Tick
         lblclock.Text = Format(Now, "hh:mm tt")
         If My.Forms.m_fullscreen IsNot Nothing AndAlso fullscreen.Visible Then updatefs()
@@ -40,21 +48,21 @@ Public Class acmain
     End Sub
 
     ''' <summary>
-    ''' Rings the first alarm, or snoozed copy, that is due at this minute. One alarm sounds at a
-    ''' time.
+    ''' Rings the alarms and snoozed copies that are due at this minute, one at a time: one that
+    ''' falls due while another sounds waits until that one is turned off or snoozed.
     ''' </summary>
     Public Sub checkalarms(ByVal minute As Date)
-        If ringing IsNot Nothing Then Exit Sub
         For Each list In {My.Settings.acalarms, My.Settings.tempalarms}
-            If list IsNot Nothing Then
-                For Each alarm In list.alarms
-                    If isdue(alarm, minute) Then
-                        ring(alarm)
-                        Exit Sub
-                    End If
-                Next
-            End If
+            If list IsNot Nothing Then waiting.AddRange(list.alarms.Where(Function(a) isdue(a, minute)))
         Next
+        ringnext()
+    End Sub
+
+    Private Sub ringnext()
+        If ringing IsNot Nothing OrElse waiting.Count = 0 Then Exit Sub
+        Dim alarm As ctalarm = waiting(0)
+        waiting.RemoveAt(0)
+        ring(alarm)
     End Sub
 
     ''' <summary>
@@ -74,6 +82,9 @@ Public Class acmain
             marqtext = alarm.marqueetext
             marqclr = Color.FromName(alarm.marqueecolor)
             mq = New marquee
+            ' Below the window (above it at the screen's foot), so that Alarm off and Snooze stay free.
+            mq.StartPosition = FormStartPosition.Manual
+            mq.Location = New Point(Left, If(Bottom + mq.Height <= Screen.FromControl(Me).WorkingArea.Bottom, Bottom, Top - mq.Height))
             mq.Show(Me)
             TopMost = True
         End If
@@ -96,7 +107,12 @@ Public Class acmain
             If task.type = "url" Then
                 Process.Start(createalarm.defaultbrowser, task.location)
             Else
-                Process.Start(task.location)
+                Try
+                    Process.Start(task.location)
+                Catch ex As ComponentModel.Win32Exception
+                    ' A document that Mono cannot open itself goes to the desktop opener.
+                    Process.Start(createalarm.defaultbrowser, """" & task.location & """")
+                End Try
             End If
         Catch ex As Exception
             ' A task that cannot be started does not keep the alarm from sounding.
@@ -176,6 +192,7 @@ Public Class acmain
     End Sub
 
     Private Sub tsbalarmoff2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbalarmoff2.Click
+        If Not tsbalarmoff2.Enabled Then Exit Sub ' Mono's PerformClick clicks a disabled button
         If ringing.puzzle Then
             ' The puzzle can only be closed once it is solved, which enables its close button.
             Dim pz As puzzle = puzzle
@@ -213,6 +230,7 @@ Public Class acmain
         End If
         ringing = Nothing
         My.Settings.Save()
+        ringnext()
     End Sub
 
     ''' <summary>
@@ -220,6 +238,7 @@ Public Class acmain
     ''' a positive tempidx with it. The copy's snoozerep counts the snoozes left.
     ''' </summary>
     Private Sub tsbsnooze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbsnooze.Click
+        If Not tsbsnooze.Enabled Then Exit Sub ' Mono's PerformClick clicks a disabled button
         stopring()
         Dim copy As ctalarm = ringing
         If Not ringing.snoozing Then
@@ -236,11 +255,14 @@ Public Class acmain
             My.Settings.tempalarms.alarms.Add(copy)
         End If
         copy.snoozerep -= 1
-        copy.time = Now.AddMinutes(ringing.snoozedur)
+        ' The copy rings at the start of a minute, so its time is rounded up to a whole minute.
+        Dim due As Date = Now.AddMinutes(ringing.snoozedur + 1)
+        copy.time = due.Date.AddHours(due.Hour).AddMinutes(due.Minute)
         copy.adate = copy.time.Date
         copy.newsnoozetime = copy.time
         ringing = Nothing
         My.Settings.Save()
+        ringnext()
     End Sub
 
     ''' <summary>
@@ -301,6 +323,10 @@ Public Class acmain
             mnufs.Checked = False
         Else
             fullscreen.BackColor = My.Settings.bgcolor
+            ' Under Mono the form is maximized after Load, and its buttons take the form's black.
+            AddHandler fullscreen.Resize, AddressOf fullscreen.fullscreen_Load
+            fullscreen.bttnexit.BackColor = SystemColors.Control
+            fullscreen.Button1.BackColor = SystemColors.Control
             fullscreen.Show()
             mnufs.Checked = True
         End If

@@ -5,7 +5,7 @@ Public Class frmdonate
         Me.DialogResult = DialogResult.OK
 
         Try
-            Process.Start("http://www.donate-page.example/thanks.php?name=Cool Timer Deluxe Classic")
+            Process.Start(createalarm.defaultbrowser, """http://www.donate-page.example/thanks.php?name=Cool Timer Deluxe Classic""")
 
         Catch ex As Exception
             MsgBox("Could not open your Web browser. To visit the site please go to ""http://www.donate-page.example/thanks.php?name=Cool Timer Deluxe Classic.""", MsgBoxStyle.Exclamation, "Error")

@@ -30,7 +30,7 @@ Public Class newversion
         'Open changelog page on default browser
 
         Try
-            Process.Start("http://www.vendor.example/cool_timer_deluxe.shtml")
+            Process.Start(createalarm.defaultbrowser, "http://www.vendor.example/cool_timer_deluxe.shtml")
         Catch ex As Exception
             MsgBox("Could not open your Web browser. To visit the site please go to ""http://www.vendor.example/cool_timer_deluxe.shtml.""", vbExclamation + vbOKOnly, "Error")
         End Try

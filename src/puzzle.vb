@@ -379,7 +379,7 @@ Public Class puzzle
 
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
-            System.Diagnostics.Process.Start("http://www.visualpharm.com")
+            System.Diagnostics.Process.Start(createalarm.defaultbrowser, "http://www.visualpharm.com")
         Catch ex As Exception
             MsgBox("Could not open your Web browser. To visit the site please go to ""http://www.visualpharm.com.""", _
                    MsgBoxStyle.Exclamation, "Error")

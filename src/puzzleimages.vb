@@ -21,7 +21,7 @@ Public Class puzzleimages
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
-            System.Diagnostics.Process.Start("http://www.visualpharm.com")
+            System.Diagnostics.Process.Start(createalarm.defaultbrowser, "http://www.visualpharm.com")
         Catch ex As Exception
             MsgBox("Could not open your Web browser. To visit the site please go to ""http://www.visualpharm.com.""", MsgBoxStyle.Exclamation, "Error")
         End Try
@@ -55,8 +55,9 @@ Public Class puzzleimages
     End Sub
 
     Private Sub rbttn_mouseclick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Picking an image turns Random off.
+        ' Picking an image turns Random off, which checks the stored image, so the picked one is checked again.
         chkrandom.Checked = False
+        CType(sender, RadioButton).Checked = True
     End Sub
 
     Private Sub puzzleimages_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown

@@ -46,12 +46,14 @@ Public Class acmaintests
                 My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {alarm("daily", now, now.DayOfWeek.ToString.Substring(0, 3))}}
                 Dim main = My.Forms.acmain
                 main.checkalarms(now)
+                Dim clicked As Date = Date.Now
                 main.tsbsnooze.PerformClick()
                 Dim original = My.Settings.acalarms.alarms(0)
                 Dim copy = My.Settings.tempalarms.alarms.Single
                 Assert.True(original.tempidx > 0)
                 Assert.Equal(original.tempidx, copy.tempidx)
-                Assert.InRange((copy.time - now).TotalMinutes, 4.9, 5.1)
+                Assert.Equal(0, copy.time.Second)
+                Assert.InRange((copy.time - clicked).TotalMinutes, 5, 6)
                 Assert.False(main.tsbalarmoff2.Enabled)
                 main.checkalarms(copy.time)
                 Assert.True(main.tsbalarmoff2.Enabled)
@@ -59,6 +61,169 @@ Public Class acmaintests
                 Assert.Empty(My.Settings.tempalarms.alarms)
                 Assert.Equal(0, original.tempidx)
                 Assert.True(original.enabled)
+                main.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub alarms_due_together_or_while_one_sounds_ring_in_turn()
+        run(Sub()
+                Dim now As Date = Date.Now
+                Dim day As String = now.DayOfWeek.ToString.Substring(0, 3)
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {
+                    alarm("first", now, day), alarm("second", now, day), alarm("later", now.AddMinutes(1), day)}}
+                Dim main = My.Forms.acmain
+                Dim alarms = My.Settings.acalarms.alarms
+                main.checkalarms(now)
+                main.checkalarms(now.AddMinutes(1))
+                Assert.Same(alarms(0), field(main, "ringing"))
+                main.tsbalarmoff2.PerformClick()
+                Assert.Same(alarms(1), field(main, "ringing"))
+                main.tsbsnooze.PerformClick()
+                Assert.Same(alarms(2), field(main, "ringing"))
+                main.tsbalarmoff2.PerformClick()
+                Assert.Null(field(main, "ringing"))
+                Assert.False(main.tsbalarmoff2.Enabled)
+                main.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub a_ringing_alarm_opens_its_tasks_and_shows_its_message_below_the_buttons()
+        run(Sub()
+                Dim log As String = opener()
+                Dim document As String = log & " notes.txt"
+                IO.File.WriteAllText(document, "notes")
+                Dim now As Date = Date.Now
+                Dim ringer = alarm("tasks", now, now.DayOfWeek.ToString.Substring(0, 3))
+                ringer.showmarquee = True
+                ringer.marqueetext = "Wake up"
+                ringer.marqueecolor = "Blue"
+                ringer.tasks.Add(New ctalarm.taskstruct With {.type = "url", .location = "http://example.org/wake"})
+                ringer.tasks.Add(New ctalarm.taskstruct With {.type = "file", .location = document})
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {ringer}}
+                Dim main = My.Forms.acmain
+                main.checkalarms(now)
+                wait(1000)
+                Assert.Equal({"http://example.org/wake", document}, IO.File.ReadAllLines(log))
+                Dim message As marquee = field(main, "mq")
+                Assert.Equal("Wake up", message.Label1.Text)
+                Assert.Equal(Color.Blue, message.Label1.ForeColor)
+                Assert.False(message.Bounds.IntersectsWith(main.RectangleToScreen(main.ToolStrip1.Bounds)))
+                main.tsbalarmoff2.PerformClick()
+                main.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub full_screen_fits_the_clock_and_its_keys_act_only_while_an_alarm_sounds()
+        run(Sub()
+                Dim now As Date = Date.Now
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {alarm("once", now)}}
+                Dim main = My.Forms.acmain
+                main.Show()
+                main.mnufs.PerformClick()
+                Dim big = My.Forms.fullscreen
+                big.Bounds = Screen.PrimaryScreen.Bounds
+                wait(500)
+                Dim digits As Rectangle = big.lbldigits.Bounds
+                Assert.True(big.ClientRectangle.Contains(digits))
+                Assert.InRange(digits.Left + digits.Width \ 2 - big.ClientSize.Width \ 2, -2, 2)
+                Assert.InRange(digits.Top + digits.Height \ 2 - big.ClientSize.Height \ 2, -2, 2)
+                For Each key In {Keys.Space, Keys.Escape}
+                    invoke(big, "OnKeyDown", New KeyEventArgs(key))
+                Next
+                Assert.False(main.IsDisposed)
+                Assert.True(My.Settings.acalarms.alarms(0).enabled)
+                Assert.Null(My.Settings.tempalarms)
+                main.checkalarms(now)
+                invoke(big, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                Assert.Single(My.Settings.tempalarms.alarms)
+                main.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub a_new_users_settings_read_back_their_default_colours_once_saved()
+        run(Sub()
+                ' A new user has no file in the folder that Mono's settings provider keeps.
+                Dim provider As Type = GetType(Configuration.LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
+                Dim folder As String = provider.GetField("userLocalPath", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+                IO.File.Delete(IO.Path.Combine(folder, "user.config"))
+                My.Settings.Reload()
+                My.Settings.hints = False
+                My.Settings.Save()
+                My.Settings.Reload()
+                Assert.Equal(Color.Lime, My.Settings.digitcolor)
+                Assert.Equal(Color.Black, My.Settings.bgcolor)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub closing_the_main_window_explains_and_hides_it()
+        run(Sub()
+                My.Settings.showexitmsg = True
+                Dim main = My.Forms.acmain
+                main.Show()
+                Dim dialog = My.Forms.exitdlg
+                whenshown(dialog, Sub()
+                                      dialog.chknoshow.Checked = True
+                                      dialog.OK_Button.PerformClick()
+                                  End Sub)
+                main.Close()
+                Assert.False(main.Visible)
+                Assert.False(main.IsDisposed)
+                Assert.False(My.Settings.showexitmsg)
+                My.Settings.showexitmsg = True
+                main.Dispose()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub hints_show_the_next_tip_and_store_the_startup_choice()
+        run(Sub()
+                IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+                Dim tips As String() = IO.File.ReadAllLines("tips.txt")
+                My.Settings.hints = True
+                Dim hint = My.Forms.hints
+                hint.Show()
+                Dim first As Integer = Array.IndexOf(tips, hint.Label1.Text)
+                Assert.True(first >= 0)
+                hint.bttnnext.PerformClick()
+                wait(1000)
+                Assert.Equal(tips((first + 1) Mod tips.Length), hint.Label2.Text)
+                Assert.Equal(0, hint.Label2.Left)
+                hint.chkstartup.Checked = False
+                hint.bttnclose.PerformClick()
+                Assert.False(My.Settings.hints)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub help_shows_the_changelog_and_donate_opens_its_page_and_stores_the_choice()
+        run(Sub()
+                Dim log As String = opener()
+                Dim main = My.Forms.acmain
+                Dim text As String = Nothing
+                Dim changes = My.Forms.changelog
+                whenshown(changes, Sub()
+                                       text = changes.rtbchg.Text
+                                       changes.OK_Button.PerformClick()
+                                   End Sub)
+                main.mnuchangelog.PerformClick()
+                Assert.Equal(My.Resources.changelog.Replace(vbCr, ""), text.Replace(vbCr, ""))
+                Dim donate = My.Forms.frmdonate
+                whenshown(donate, Sub()
+                                      donate.CheckBox1.Checked = True
+                                      donate.OK_Button.PerformClick()
+                                  End Sub)
+                Assert.Empty(messages(Sub() main.mnudonate.PerformClick()))
+                wait(500)
+                Dim page As String = IO.File.ReadAllText(log).Trim
+                Assert.StartsWith("http://www.donate-page.example/thanks.php?name=", page)
+                Assert.Contains(" ", page) ' the whole address, spaces and all, is one argument
+                Assert.True(My.Settings.nodonate)
+                My.Settings.nodonate = False
                 main.Dispose()
             End Sub)
     End Sub

@@ -94,6 +94,80 @@ Public Class createalarmtests
     End Sub
 
     <Fact>
+    Sub an_empty_address_is_refused()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim url = My.Forms.addurltask
+                Dim shown As List(Of String) = Nothing
+                whenshown(url, Sub()
+                                   url.combourl.Text = " "
+                                   shown = messages(Sub() url.OK_Button.PerformClick())
+                                   Assert.True(url.Visible)
+                                   url.Cancel_Button.PerformClick()
+                               End Sub)
+                whenshown(dialog, Sub()
+                                      dialog.bttnaddurl.PerformClick()
+                                      Assert.Equal(0, dialog.lvtasks.Items.Count)
+                                      dialog.bttncancel.PerformClick()
+                                  End Sub)
+                dialog.ShowDialog()
+                Assert.Equal("Error", shown.Single)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub duck_options_are_saved_with_the_alarm()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim options = My.Forms.duckop
+                whenshown(options, Sub()
+                                       options.cmbokills.SelectedItem = "3"
+                                       options.rbttnslow.Checked = True
+                                       options.bttnOK.PerformClick()
+                                   End Sub)
+                whenshown(dialog, Sub()
+                                      dialog.chkduck.Checked = True
+                                      dialog.bttnduck.PerformClick()
+                                      dialog.chkFri.Checked = True
+                                      dialog.bttnsave.PerformClick()
+                                  End Sub)
+                dialog.ShowDialog()
+                Dim saved = My.Settings.acalarms.alarms.Single
+                Assert.True(saved.duck)
+                Assert.Equal(3, saved.duckkills)
+                Assert.Equal(1, saved.duckspeed)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub the_picked_puzzle_image_or_random_is_kept()
+        run(Sub()
+                Dim dialog = My.Forms.createalarm
+                Dim picked As New List(Of String)
+                whenshown(dialog, Sub()
+                                      For Each random In {False, True}
+                                          Dim images = My.Forms.puzzleimages
+                                          whenshown(images, Sub()
+                                                                If random Then
+                                                                    images.chkrandom.Checked = True
+                                                                Else
+                                                                    Dim elephant As RadioButton = images.GroupBox1.Controls("pelephant")
+                                                                    invoke(elephant, "OnClick", EventArgs.Empty)
+                                                                    invoke(elephant, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                                                End If
+                                                                images.Button1.PerformClick()
+                                                            End Sub)
+                                          dialog.bttnpuzzle.PerformClick()
+                                          picked.Add(dialog.pimg)
+                                      Next
+                                      dialog.bttncancel.PerformClick()
+                                  End Sub)
+                dialog.ShowDialog()
+                Assert.Equal({"pelephant", "random"}, picked)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub a_recording_is_saved_as_a_playable_wave_and_becomes_the_sound()
         run(Sub()
                 Dim dialog = My.Forms.createalarm

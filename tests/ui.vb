@@ -10,6 +10,7 @@ Imports System.Threading
 Module ui
     Sub run(ByVal test As Action)
         Dim failure As Exception = Nothing
+        Dim browser As String = createalarm.defaultbrowser
         Dim t As New Thread(Sub()
                                 Try
                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException, True)
@@ -24,6 +25,7 @@ Module ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
+        createalarm.defaultbrowser = browser
         If failure IsNot Nothing Then Throw New Exception(failure.ToString)
     End Sub
 
@@ -52,6 +54,17 @@ Module ui
         action()
         t.Dispose()
         Return seen
+    End Function
+
+    ''' <summary>
+    ''' Points the desktop opener at a script that writes each address it is given to the returned file.
+    ''' </summary>
+    Function opener() As String
+        Dim log As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(log & ".sh", "#!/bin/sh" & vbLf & "echo ""$1"" >> " & log & vbLf)
+        Process.Start("chmod", "+x " & log & ".sh").WaitForExit()
+        createalarm.defaultbrowser = log & ".sh"
+        Return log
     End Function
 
     Sub wait(ByVal milliseconds As Integer)
