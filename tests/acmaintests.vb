@@ -91,7 +91,7 @@ Public Class acmaintests
     <Fact>
     Sub a_ringing_alarm_opens_its_tasks_and_shows_its_message_below_the_buttons()
         run(Sub()
-                Dim log As String = opener()
+                Dim log As String = browserlog()
                 Dim document As String = log & " notes.txt"
                 IO.File.WriteAllText(document, "notes")
                 Dim now As Date = Date.Now
@@ -202,7 +202,7 @@ Public Class acmaintests
     <Fact>
     Sub help_shows_the_changelog_and_donate_opens_its_page_and_stores_the_choice()
         run(Sub()
-                Dim log As String = opener()
+                Dim log As String = browserlog()
                 Dim main = My.Forms.acmain
                 Dim text As String = Nothing
                 Dim changes = My.Forms.changelog

@@ -10,7 +10,6 @@ Imports System.Threading
 Module ui
     Sub run(ByVal test As Action)
         Dim failure As Exception = Nothing
-        Dim browser As String = createalarm.defaultbrowser
         Dim t As New Thread(Sub()
                                 Try
                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException, True)
@@ -25,7 +24,6 @@ Module ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
-        createalarm.defaultbrowser = browser
         If failure IsNot Nothing Then Throw New Exception(failure.ToString)
     End Sub
 
@@ -57,13 +55,12 @@ Module ui
     End Function
 
     ''' <summary>
-    ''' Points the desktop opener at a script that writes each address it is given to the returned file.
+    ''' A new file for the stand-in desktop opener (stubs/xdg-open, found on PATH) to write each
+    ''' address it is given to.
     ''' </summary>
-    Function opener() As String
+    Function browserlog() As String
         Dim log As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(log & ".sh", "#!/bin/sh" & vbLf & "echo ""$1"" >> " & log & vbLf)
-        Process.Start("chmod", "+x " & log & ".sh").WaitForExit()
-        createalarm.defaultbrowser = log & ".sh"
+        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
         Return log
     End Function
 
