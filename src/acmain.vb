@@ -275,6 +275,8 @@ Public Class acmain
             .lbldigits.Text = Format(Now, "hh:mm tt")
             .pnlalarmtime.Visible = alarm IsNot Nothing
             If alarm IsNot Nothing Then .lblalarmtime.Text = "Alarm: " & Format(alarm.time, "hh:mm tt")
+            ' Centred below the digits, wherever they were fitted.
+            .pnlalarmtime.Location = New Point((.ClientSize.Width - .pnlalarmtime.Width) \ 2, .lbldigits.Bottom)
         End With
     End Sub
 

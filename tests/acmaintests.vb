@@ -116,7 +116,7 @@ Public Class acmaintests
     End Sub
 
     <Fact>
-    Sub full_screen_fits_the_clock_and_its_keys_act_only_while_an_alarm_sounds()
+    Sub full_screen_fits_the_clock_with_the_alarm_time_below_and_its_keys_act_only_while_an_alarm_sounds()
         run(Sub()
                 Dim now As Date = Date.Now
                 My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {alarm("once", now)}}
@@ -137,6 +137,10 @@ Public Class acmaintests
                 Assert.True(My.Settings.acalarms.alarms(0).enabled)
                 Assert.Null(My.Settings.tempalarms)
                 main.checkalarms(now)
+                Dim alarmtime As Rectangle = big.pnlalarmtime.Bounds
+                Assert.True(big.pnlalarmtime.Visible)
+                Assert.InRange(alarmtime.Top, digits.Bottom, big.ClientSize.Height - alarmtime.Height)
+                Assert.InRange(alarmtime.Left + alarmtime.Width \ 2 - big.ClientSize.Width \ 2, -2, 2)
                 invoke(big, "OnKeyDown", New KeyEventArgs(Keys.Space))
                 Assert.Single(My.Settings.tempalarms.alarms)
                 main.Dispose()
@@ -281,9 +285,52 @@ Public Class acmaintests
     End Sub
 
     <Fact>
-    Sub update_check_compares_versions()
-        Assert.True(acmain.isnewer("1.0.1"))
-        Assert.False(acmain.isnewer("1.0.0.0"))
-        Assert.False(acmain.isnewer("0.9"))
+    Sub check_for_updates_offers_and_downloads_only_a_newer_version()
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim server As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        free.Stop()
+        Dim served As String = "1.0.0.0"
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add(server)
+        listener.Start()
+        Dim serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Dim context = listener.GetContext()
+                                                      Dim body() As Byte = {}
+                                                      Select Case context.Request.Url.AbsolutePath
+                                                          Case "/version.txt" : body = Text.Encoding.ASCII.GetBytes(served)
+                                                          Case "/securedownloads/ctimerdx.exe" : body = Text.Encoding.ASCII.GetBytes("installer")
+                                                          Case Else : context.Response.StatusCode = 404
+                                                      End Select
+                                                      context.Response.OutputStream.Write(body, 0, body.Length)
+                                                      context.Response.Close()
+                                                  Loop
+                                              Catch ex As Net.HttpListenerException
+                                                  ' The listener was stopped.
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        serve.Start()
+        run(Sub()
+                My.Settings("updateserver") = server
+                Dim main = My.Forms.acmain
+                Dim offer = My.Forms.newversion
+                Dim versions() As String = Nothing
+                whenshown(offer, Sub()
+                                     versions = {offer.lbliversion.Text, offer.lblnversion.Text}
+                                     offer.bttnupdate.PerformClick()
+                                 End Sub)
+                Dim installer As String = IO.Path.GetTempPath.TrimEnd("/"c) & "\awesome.exe"
+                IO.File.Delete(installer)
+                Assert.Equal({"This is the newest version."}, messages(Sub() main.mnuupdate.PerformClick()))
+                served = "2.0.0"
+                Assert.Equal({"Click OK to close the program and install the new version."}, messages(Sub() main.mnuupdate.PerformClick(), "Cancel"))
+                Assert.Equal({"Installed version: 1.0.0.0", "New version: 2.0.0"}, versions)
+                Assert.Equal("installer", IO.File.ReadAllText(installer))
+                listener.Stop()
+                Assert.Equal({"The update check failed: the update server could not be reached."}, messages(Sub() main.mnuupdate.PerformClick()))
+                main.Dispose()
+            End Sub)
     End Sub
 End Class

@@ -78,6 +78,30 @@ Public Class createalarmtests
     End Sub
 
     <Fact>
+    Sub delete_asks_first_and_removes_the_alarm_with_its_snoozed_copy()
+        run(Sub()
+                Dim first = alarm("first", Today.AddHours(7), "Mon")
+                Dim copy = alarm("first", Today.AddHours(7))
+                first.tempidx = 1
+                copy.tempidx = 1
+                My.Settings.acalarms = New alist With {.alarms = New List(Of ctalarm) From {first, alarm("second", Today.AddHours(8), "Tue")}}
+                My.Settings.tempalarms = New alist With {.alarms = New List(Of ctalarm) From {copy}}
+                Dim asked As New List(Of String)
+                Dim rows = listed(Sub(manage)
+                                      manage.lvalarms.Items(0).Selected = True
+                                      asked.AddRange(messages(Sub() manage.ToolStripButton3.PerformClick(), "No"))
+                                      Assert.Equal(2, manage.lvalarms.Items.Count)
+                                      Assert.Single(My.Settings.tempalarms.alarms)
+                                      asked.AddRange(messages(Sub() manage.ToolStripButton3.PerformClick(), "Yes"))
+                                  End Sub)
+                Assert.Equal(2, asked.Count)
+                Assert.Equal({"second"}, rows.Select(Function(r) r(0)))
+                Assert.Equal({"second"}, My.Settings.acalarms.alarms.Select(Function(a) a.name))
+                Assert.Empty(My.Settings.tempalarms.alarms)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub a_repeating_alarm_with_no_day_is_refused()
         run(Sub()
                 Dim dialog = My.Forms.createalarm
@@ -88,7 +112,7 @@ Public Class createalarmtests
                                       dialog.bttncancel.PerformClick()
                                   End Sub)
                 dialog.ShowDialog()
-                Assert.Equal("Alarm", shown.Single)
+                Assert.Equal("Please tick at least one day on which the alarm repeats.", shown.Single)
                 Assert.Null(My.Settings.acalarms)
             End Sub)
     End Sub
@@ -111,7 +135,7 @@ Public Class createalarmtests
                                       dialog.bttncancel.PerformClick()
                                   End Sub)
                 dialog.ShowDialog()
-                Assert.Equal("Error", shown.Single)
+                Assert.Equal("Please enter a url.", shown.Single)
             End Sub)
     End Sub
 

@@ -8,11 +8,19 @@ Imports System.Threading
 ''' instances are new, and with no alarms saved.
 ''' </summary>
 Module ui
+    Private shownfailure As Exception
+
     Sub run(ByVal test As Action)
         Dim failure As Exception = Nothing
+        shownfailure = Nothing
         Dim t As New Thread(Sub()
                                 Try
                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException, True)
+                                    ' Mono hands async completions, such as a download's, to a control that the first
+                                    ' UI thread made, so each test's thread makes its own.
+                                    Dim completions As New Control
+                                    completions.CreateControl()
+                                    GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, completions)
                                     My.Settings.acalarms = Nothing
                                     My.Settings.tempalarms = Nothing
                                     My.Settings.hints = False
@@ -24,27 +32,38 @@ Module ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
+        failure = If(shownfailure, failure)
         If failure IsNot Nothing Then Throw New Exception(failure.ToString)
     End Sub
 
     ''' <summary>
     ''' Does the action once the form is shown and waits for input, as a user would in a modal dialog.
+    ''' A failure in it fails the test and closes the form, which would else wait for input for ever.
     ''' </summary>
     Sub whenshown(ByVal form As Form, ByVal action As Action)
-        AddHandler form.Shown, Sub() form.BeginInvoke(action)
+        AddHandler form.Shown, Sub() form.BeginInvoke(Sub()
+                                                          Try
+                                                              action()
+                                                          Catch ex As Exception
+                                                              shownfailure = If(shownfailure, ex)
+                                                              form.Close()
+                                                          End Try
+                                                      End Sub)
     End Sub
 
     ''' <summary>
-    ''' Closes the message boxes that the action shows and returns their captions.
+    ''' Answers the message boxes that the action shows with the button named, else closes them, and
+    ''' returns their texts.
     ''' </summary>
-    Function messages(ByVal action As Action) As List(Of String)
+    Function messages(ByVal action As Action, Optional ByVal answer As String = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.GetType.Name = "MessageBoxForm" Then
-                                       seen.Add(f.Text)
-                                       f.Close()
+                                       seen.Add(field(f, "msgbox_text"))
+                                       Dim button = CType(field(f, "buttons"), Button()).FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = answer)
+                                       If button Is Nothing Then f.Close() Else button.PerformClick()
                                    End If
                                Next
                            End Sub
