@@ -105,7 +105,8 @@ Public Class acmaintests
                 Dim main = My.Forms.acmain
                 main.checkalarms(now)
                 wait(1000)
-                Assert.Equal({"http://example.org/wake", document}, IO.File.ReadAllLines(log))
+                ' The two tasks open at once, so the opener may log them in either order.
+                Assert.Equal({"http://example.org/wake", document}.OrderBy(Function(a) a), IO.File.ReadAllLines(log).OrderBy(Function(a) a))
                 Dim message As marquee = field(main, "mq")
                 Assert.Equal("Wake up", message.Label1.Text)
                 Assert.Equal(Color.Blue, message.Label1.ForeColor)

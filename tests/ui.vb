@@ -24,7 +24,17 @@ Module ui
                                     My.Settings.acalarms = Nothing
                                     My.Settings.tempalarms = Nothing
                                     My.Settings.hints = False
-                                    test()
+                                    Try
+                                        test()
+                                    Finally
+                                        ' Forms left undisposed would be finalized as the run ends, which under Mono
+                                        ' lays out their tool strips with finalized images and ends the run.
+                                        Dim forms = My.Forms.GetType.GetFields.Select(Function(f) TryCast(f.GetValue(My.Forms), Form))
+                                        For Each f In forms.Concat(Application.OpenForms.Cast(Of Form)).Where(Function(x) x IsNot Nothing).ToList
+                                            f.Dispose()
+                                        Next
+                                        completions.Dispose()
+                                    End Try
                                 Catch ex As Exception
                                     failure = ex
                                 End Try
