@@ -29,7 +29,7 @@ Module ui
                                     Finally
                                         ' Forms left undisposed would be finalized as the run ends, which under Mono
                                         ' lays out their tool strips with finalized images and ends the run.
-                                        Dim forms = My.Forms.GetType.GetFields.Select(Function(f) TryCast(f.GetValue(My.Forms), Form))
+                                        Dim forms = My.Forms.GetType.GetFields.Select(Function(m) TryCast(m.GetValue(My.Forms), Form))
                                         For Each f In forms.Concat(Application.OpenForms.Cast(Of Form)).Where(Function(x) x IsNot Nothing).ToList
                                             f.Dispose()
                                         Next
