@@ -4,17 +4,18 @@ Imports System.Threading
 ''' </summary>
 Module Module1
     Private Structure FILETIME
-        Dim dwLowDateTime As Long
-        Dim dwHighDateTime As Long
+        Dim dwLowDateTime As Integer
+        Dim dwHighDateTime As Integer
     End Structure
 
-    Private Declare Function CreateWaitableTimer Lib "kernel32" Alias "CreateWaitableTimerA" (ByVal lpSemaphoreAttributes As Long, ByVal bManualReset As Long, ByVal lpName As String) As Long
-    Private Declare Function OpenWaitableTimer Lib "kernel32" Alias "OpenWaitableTimerA" (ByVal dwDesiredAccess As Long, ByVal bInheritHandle As Long, ByVal lpName As String) As Long
-    Private Declare Function SetWaitableTimer Lib "kernel32" (ByVal hTimer As Long, lpDueTime As FILETIME, ByVal lPeriod As Long, ByVal pfnCompletionRoutine As Long, ByVal lpArgToCompletionRoutine As Long, ByVal fResume As Long) As Long
-    Private Declare Function CancelWaitableTimer Lib "kernel32" (ByVal hTimer As Long) As Long
-    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Long) As Long
-    Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As Long, ByVal dwMilliseconds As Long) As Long
-    Private Declare Function MsgWaitForMultipleObjects Lib "user32" (ByVal nCount As Long, ByVal pHandles As Long, ByVal fWaitAll As Long, ByVal dwMilliseconds As Long, ByVal dwWakeMask As Long) As Long
+    Private Declare Function CreateWaitableTimer Lib "kernel32" Alias "CreateWaitableTimerA" (ByVal lpSemaphoreAttributes As IntPtr, ByVal bManualReset As Integer, ByVal lpName As String) As IntPtr
+    Private Declare Function OpenWaitableTimer Lib "kernel32" Alias "OpenWaitableTimerA" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal lpName As String) As IntPtr
+    Private Declare Function SetWaitableTimer Lib "kernel32" (ByVal hTimer As IntPtr, ByRef lpDueTime As FILETIME, ByVal lPeriod As Integer, ByVal pfnCompletionRoutine As IntPtr, ByVal lpArgToCompletionRoutine As IntPtr, ByVal fResume As Integer) As Integer
+    Private Declare Function CancelWaitableTimer Lib "kernel32" (ByVal hTimer As IntPtr) As Integer
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As IntPtr) As Integer
+    Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As IntPtr, ByVal dwMilliseconds As Integer) As Integer
+    ' pHandles points to an array of handles; passed ByRef, the one timer handle is that array.
+    Private Declare Function MsgWaitForMultipleObjects Lib "user32" (ByVal nCount As Integer, ByRef pHandles As IntPtr, ByVal fWaitAll As Integer, ByVal dwMilliseconds As Integer, ByVal dwWakeMask As Integer) As Integer
     Private Const WAIT_FAILED As Long = &HFFFFFFFF
     Private Const WAIT_TIMEOUT = &H102&
     Private Const WAIT_ABANDONED = &H80&
@@ -54,7 +55,7 @@ Module Module1
     ''' Waits the given number of seconds on a named waitable timer.
     ''' </summary>
     Public Sub Wait(ByVal lNumberOfSeconds As Long)
-        Dim hTimer As Long
+        Dim hTimer As IntPtr
         Dim nDueTime As Double
         Dim ftFileTime As FILETIME
         Dim lRetVal As Long
@@ -65,7 +66,7 @@ Module Module1
         'We will use the name of the app plus the name timer
         sTimerName = Application.ProductName & "Timer"
         'Create the timer
-        hTimer = CreateWaitableTimer(0&, &HFFFFFFFF, sTimerName)
+        hTimer = CreateWaitableTimer(IntPtr.Zero, &HFFFFFFFF, sTimerName)
         If Err.LastDllError = ERROR_ALREADY_EXISTS Then
             ' Timer already exists, this indicates that someone called
             ' this function while it is still processing.
@@ -75,7 +76,7 @@ Module Module1
             ftFileTime.dwLowDateTime = -1
             ftFileTime.dwHighDateTime = -1
             'Set this timer to go off
-            lRetVal = SetWaitableTimer(hTimer, ftFileTime, 0, 0, 0, 0)
+            lRetVal = SetWaitableTimer(hTimer, ftFileTime, 0, IntPtr.Zero, IntPtr.Zero, 0)
         End If
 
         'Set the value nDueTime to the desired delay time.
@@ -98,7 +99,7 @@ Module Module1
         ftFileTime.dwLowDateTime = dLowPart
 
         'Start the timer
-        lRetVal = SetWaitableTimer(hTimer, ftFileTime, 0, 0, 0, 0)
+        lRetVal = SetWaitableTimer(hTimer, ftFileTime, 0, IntPtr.Zero, IntPtr.Zero, 0)
 
         'Loop until the timer goes off
         'WaitForSingleObject will do the same thing.  

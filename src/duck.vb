@@ -113,9 +113,9 @@ Public Class duck
     End Sub
 
     Private Sub Form1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-        ' Every click plays the shot, hit or miss.
+        ' Every click plays the shot, hit or miss. A shot while the duck falls leaves the fall to Timer2.
         player.Play()
-        If dead = True Then
+        If dead = True And Not Timer2.Enabled Then
             dead = False
             Timer1.Start()
         End If
@@ -274,7 +274,7 @@ Public Class duck
 
     Private Sub sky_MouseDown(sender As Object, e As MouseEventArgs) Handles sky.MouseDown
         player.Play()
-        If dead = True Then
+        If dead = True And Not Timer2.Enabled Then
             dead = False
             Timer1.Start()
         End If

@@ -60,19 +60,19 @@ Public Class mag
         '------------------------------------------------------------'
         'The amount to multiply with the width and height of this this form'
         '  to get the new ratio for the picture'
-        Dim RatioMultiplier As Single = 0.0025
+        Dim RatioMultiplier As Single = 0.25
 
         'Get the ratio of the width and height of the image and multiply by our'
         '  ratio multiplier to get the final ratio of the picture'
         Dim ZoomButtonX As Single = Me.Width * RatioMultiplier
-        ' At the fixed 65 pixel size this gives 65 * 0.0025 = 0.1625, which is also the source
-        ' width and height used when drawing onto the form.
+        ' At the fixed 65 pixel size this gives 65 * 0.25 = 16.25, which is also the source
+        ' width and height used when drawing onto the form, a four times enlargement.
         Dim ZoomButtonY As Single = Me.Height * RatioMultiplier
 
         'The value we will use to add to the current mouse coordinates'
         Dim OffsetX As Single = ZoomButtonX \ 2
-        ' The \ operator rounds 0.1625 to a whole 0 before halving, so the offset is 0 at this
-        ' size.
+        ' The \ operator rounds 16.25 to a whole 16 before halving, so the offset is 8 at this
+        ' size and the cursor is at the middle of the enlarged area.
         Dim OffsetY As Single = ZoomButtonY \ 2
         'END VARIABLES'
         '--------------------------------------------------------------'
@@ -136,6 +136,8 @@ Public Class mag
         '--------------------------------------------------------------'
 
         CurrentFormGraphicObject.Dispose()
+        TheGraphicsToDrawWith.Dispose()
+        objBitmap.Dispose()
     End Sub
 
 End Class

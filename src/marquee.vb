@@ -11,6 +11,8 @@ Public Class marquee
                 acmain.TopMost = True
             End If
         End If
+        ' The scroll timer is no part of the form's components, so it goes with the form here.
+        tmrscroll.Dispose()
         Me.Dispose()
     End Sub
 

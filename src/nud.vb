@@ -140,7 +140,7 @@ Partial Public Class nud : Inherits NumericUpDown
         Dim CurrentNumber As Integer = 0
         If Integer.TryParse(tb.Text, CurrentNumber) Then
 
-            If CurrentNumber > Me.Maximum Then
+            If CurrentNumber > Me.Maximum Or CurrentNumber < Me.Minimum Then
                 CurrentNumber = oldval
             End If
             If CurrentNumber < 10 And Not bNoZero Then

@@ -24,6 +24,8 @@ Public Class recordalm
     Private Sub brecord_Click(sender As System.Object, e As System.EventArgs) Handles brecord.Click
         bstop.Enabled = True
         bplay.Enabled = False
+        ' A second click would uncheck the button while it records, so it waits for Stop.
+        brecord.Enabled = False
 
         Try
             'Tell the MCI to open a new sound file and record it
@@ -62,6 +64,7 @@ Public Class recordalm
             bplay.Enabled = True
             bok.Enabled = True
             brecord.Checked = False
+            brecord.Enabled = True
             Try
 
                 'Create the directory where we will store our wave files

@@ -15,6 +15,36 @@ Public Class acmaintests
     End Sub
 
     <Fact>
+    Sub a_second_start_shows_the_running_clock_and_a_start_for_a_new_timer_runs_beside_it()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
+        Dim pipes As String = IO.Path.Combine(folder, "tmp")
+        IO.Directory.CreateDirectory(pipes)
+        Dim copies As New List(Of Process)
+        ' Each copy is the program as start.sh runs it; copies find each other through a pipe in TMPDIR.
+        Dim start = Function(args As String)
+                        Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src/bin/Debug/net48/alarmclock.exe") & """ " & args) With {.UseShellExecute = False}
+                        info.EnvironmentVariables("TMPDIR") = pipes
+                        info.EnvironmentVariables("HOME") = folder
+                        copies.Add(Process.Start(info))
+                        Return copies.Last
+                    End Function
+        Try
+            start("")
+            Dim until As Date = Now.AddSeconds(30)
+            Do While IO.Directory.GetFileSystemEntries(pipes).Length = 0 And Now < until
+                Threading.Thread.Sleep(100)
+            Loop
+            Assert.True(start("").WaitForExit(30000))
+            Assert.False(start("newtimer").WaitForExit(10000))
+            Assert.False(copies(0).HasExited)
+        Finally
+            For Each copy In copies.Where(Function(c) Not c.HasExited)
+                copy.Kill()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Sub an_alarm_rings_at_its_time_and_day_only()
         run(Sub()
                 Dim tuesday As New Date(2026, 12, 15, 7, 30, 0)
@@ -112,6 +142,7 @@ Public Class acmaintests
                 Assert.Equal(Color.Blue, message.Label1.ForeColor)
                 Assert.False(message.Bounds.IntersectsWith(main.RectangleToScreen(main.ToolStrip1.Bounds)))
                 main.tsbalarmoff2.PerformClick()
+                Assert.False(message.tmrscroll.Enabled)
                 main.Dispose()
             End Sub)
     End Sub

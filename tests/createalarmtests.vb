@@ -11,6 +11,7 @@ Public Class createalarmtests
                                End Sub)
                 whenshown(dialog, Sub()
                                       dialog.txtname.Text = "Work"
+                                      dialog.nudhour.Controls(1).Text = "-1" ' typed below the minimum
                                       dialog.nudhour.Value = 6
                                       dialog.nudmin.Value = 45
                                       dialog.cboampm.SelectedIndex = 1
@@ -199,8 +200,14 @@ Public Class createalarmtests
                 Dim file As String = Nothing
                 whenshown(recorder, Sub()
                                         recorder.brecord.PerformClick()
+                                        ' A second click on record, as the mouse makes it, while it records.
+                                        Dim at As Point = recorder.brecord.Bounds.Location + New Size(5, 5)
+                                        For Each name In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+                                            invoke(recorder.ToolStripct, name, New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+                                        Next
                                         wait(500)
                                         recorder.bstop.PerformClick()
+                                        Assert.Equal("Recording saved.", recorder.Label1.Text)
                                         file = recorder.recfilename
                                         recorder.bok.PerformClick()
                                     End Sub)

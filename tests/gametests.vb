@@ -76,6 +76,7 @@ Public Class gametests
                 Assert.False(field(dk, "dead"))
                 invoke(dk, "fly_MouseDown", dk.fly, New MouseEventArgs(MouseButtons.Left, 1, dk.fly.Width \ 2, dk.fly.Height \ 2, 0))
                 Assert.True(field(dk, "dead"))
+                invoke(dk, "sky_MouseDown", dk.sky, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)) ' a shot while it falls
                 Dim until As Date = Now.AddSeconds(10)
                 Do While dk.bttnlock.Text <> "Unlocked" And Now < until
                     wait(50)

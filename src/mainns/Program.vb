@@ -14,7 +14,8 @@ Namespace mainns
             MyBase.New()
             MyBase.EnableVisualStyles = True
             MyBase.MainForm = My.Forms.acmain
-            MyBase.IsSingleInstance = True
+            ' A copy that disableSI starts with "newtimer" runs beside this one.
+            MyBase.IsSingleInstance = Not Environment.GetCommandLineArgs().Contains("newtimer")
         End Sub
 
         Public Shared Sub Main(args As String())
