@@ -72,6 +72,7 @@ Public Class ColorPicker
             'using a brush is more efficient than drawing lines
             Dim cBack As New SolidBrush(colorInfoItem.Color)
             e.Graphics.FillRectangle(cBack, rc)
+            cBack.Dispose()
 
             'just to draw a black frame around the color
             e.Graphics.DrawRectangle(SystemPens.WindowText, rc)
@@ -86,7 +87,7 @@ Public Class ColorPicker
             End If
 
             ' The text is centred vertically: a 15 px row with a 13 px font starts 1 px down.
-            e.Graphics.DrawString(colorInfoItem.Text, Me.Font, cText, e.Bounds.X + rc.X + rc.Width + 2, e.Bounds.Y + (e.Bounds.Height - Me.Font.Height) / 2)
+            e.Graphics.DrawString(colorInfoItem.Text, Me.Font, cText, rc.X + rc.Width + 2, e.Bounds.Y + (e.Bounds.Height - Me.Font.Height) / 2)
 
             If (e.State And DrawItemState.NoFocusRect) = 0 Then
                 e.DrawFocusRectangle()

@@ -62,14 +62,13 @@ Module Module1
         Dim lTickCount As Long
         Dim sTimerName As String
 
-        'Create a unique name for this timer.
-        'We will use the name of the app plus the name timer
-        sTimerName = Application.ProductName & "Timer"
+        'Create a unique name for this timer, so that each wait has a timer of its own.
+        'We will use the name of the app plus the name timer and a new GUID
+        sTimerName = Application.ProductName & "Timer" & Guid.NewGuid().ToString()
         'Create the timer
         hTimer = CreateWaitableTimer(IntPtr.Zero, &HFFFFFFFF, sTimerName)
         If Err.LastDllError = ERROR_ALREADY_EXISTS Then
-            ' Timer already exists, this indicates that someone called
-            ' this function while it is still processing.
+            ' Timer already exists under this name.
         Else
             'Set the due time to -1 so this timer will never go off
             '-1 is a special vale.

@@ -10,7 +10,8 @@ Public Class addurltask
         End If
 
         Dim burl As String = combourl.Text
-        If burl.StartsWith("http://") OrElse burl.StartsWith("https://") Then
+        ' An address that names its scheme, such as HTTPS:// or ftp://, is kept as typed.
+        If burl.Contains("://") Then
             burl = combourl.Text
         Else
             burl = "http://" & combourl.Text

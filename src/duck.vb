@@ -20,7 +20,7 @@ Public Class duck
     Private Shared Function GetPixelColor(ByVal x As Integer, ByVal y As Integer, ByVal ctrl As Control) As Color
         Dim hdc As IntPtr = GetDC(ctrl.Handle)
         Dim pixel As UInt32 = GetPixel(hdc, x, y)
-        ReleaseDC(IntPtr.Zero, hdc)
+        ReleaseDC(ctrl.Handle, hdc)
         Return Drawing.Color.FromArgb(CType((pixel And &HFFL), Integer), CType((pixel And &HFF00L) >> 8, Integer), CType((pixel And &HFF0000L) >> 16, Integer))
     End Function
 
@@ -178,10 +178,11 @@ Public Class duck
                 fly.Image = My.Resources.dd
             End If
             fly.Refresh()
-            ' The red mark is drawn straight onto the form and is lost on the next repaint.
-            Dim graph As Graphics = Me.CreateGraphics
+            ' The red mark is drawn straight onto the duck and is lost on the next repaint.
+            Dim graph As Graphics = fly.CreateGraphics
             graph.DrawEllipse(Pens.Red, e.X - 10, e.Y - 10, 20, 20)
             graph.FillEllipse(Brushes.Red, e.X - 10, e.Y - 10, 20, 20)
+            graph.Dispose()
             dead = True
             ' The fall starts from the duck's current height.
             deadx = fly.Location.Y

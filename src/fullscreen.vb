@@ -91,6 +91,7 @@ Public Class fullscreen
             lbldigits.Font = font
             gfx = lbldigits.CreateGraphics
             mWidth = CInt(gfx.MeasureString("00:00 AM", lbldigits.Font).Width)
+            gfx.Dispose()
         Loop While mWidth >= Me.Width
 
         Dim newlocation As Point

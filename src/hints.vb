@@ -31,9 +31,9 @@ Public Class hints
 
             Dim r As New Random 'To set the preliminary random tip.
             Dim nextt As Integer 'Stores index to next tip.
-            ' An empty tips.txt makes Random.Next throw here, since the upper bound is below zero,
-            ' and the Catch then closes the form.
-            tip1 = r.Next(0, tiplist.Count - 1)
+            ' The upper bound is exclusive, so any tip can be the first. An empty tips.txt makes the
+            ' lookup below throw, and the Catch then closes the form.
+            tip1 = r.Next(0, tiplist.Count)
 
             Dim tmp As Label = Label1
             tmp.Location = New Point(0, 0)

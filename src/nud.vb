@@ -161,6 +161,7 @@ Partial Public Class nud : Inherits NumericUpDown
         End Get
         Set(ByVal value As Integer)
             Me.mlength = value
+            CType(Me.Controls(1), TextBox).MaxLength = value
         End Set
     End Property
 

@@ -343,6 +343,7 @@ Public Class puzzle
             Dim g As Graphics = Graphics.FromImage(nb)
             g.DrawImage(hello, 0, 0)
             g.DrawImage(b, 0, 0)
+            b.Dispose()
             Me.PictureBox1.Image = nb
             g.Dispose()
         ElseIf Me.xx = 1 Then
@@ -351,6 +352,7 @@ Public Class puzzle
             Dim g As Graphics = Graphics.FromImage(nb)
             g.DrawImage(hello, 0, 0)
             g.DrawImage(b, 0, 0)
+            b.Dispose()
             Me.PictureBox1.Image = nb
             g.Dispose()
         Else : Me.PictureBox1.Image = hello

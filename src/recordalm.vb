@@ -33,6 +33,7 @@ Public Class recordalm
             ' The alias "capture" names this buffer for the later record, save and close commands,
             ' so all of them must use the same alias.
             sndReturnOpen = mciSendString("open new type waveaudio alias capture", Nothing, 0, 0)
+            If sndReturnOpen <> 0 Then Throw New System.ApplicationException(sndReturnOpen.ToString())
 
             'Start Capture
             Dim sndReturnCapture As Integer
@@ -41,7 +42,7 @@ Public Class recordalm
             'If the second call failed, then throw an Application exception with the error
             If (sndReturnCapture) Then
                 Dim errMessage As String
-                errMessage = Err.GetException.Message
+                errMessage = sndReturnCapture.ToString()
                 Throw New System.ApplicationException(errMessage)
             End If
 
@@ -93,10 +94,10 @@ Public Class recordalm
                 Dim sndReturnClose As Integer
                 sndReturnClose = mciSendString("close capture", Nothing, 0, 0)
 
-                'If the second call failed, then throw an Application exception with the error
-                If (sndReturnClose <> 0) Then
+                'If either call failed, then throw an Application exception with the error
+                If (sndReturnSave <> 0 Or sndReturnClose <> 0) Then
                     Dim sndErr As Integer
-                    sndErr = Err.LastDllError
+                    sndErr = If(sndReturnSave <> 0, sndReturnSave, sndReturnClose)
                     Dim errMessage As String
                     errMessage = sndErr.ToString()
                     Throw New System.ApplicationException(errMessage)
@@ -107,6 +108,8 @@ Public Class recordalm
 
                 'Catch any exception that may be thrown, especially with permission issues
             Catch exp As Exception
+                ' Nothing was saved, so OK has no file to hand back.
+                recfilename = ""
                 MessageBox.Show("There was an error recording the sound. The error returned was: " + System.Environment.NewLine + System.Environment.NewLine + exp.Message, "Error Recording Sound")
             End Try
 
@@ -142,6 +145,10 @@ Public Class recordalm
 
         End If
         Me.Close()
+    End Sub
+    Private Sub recordalm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' A recording still running when the dialog closes is closed with it.
+        If brecord.Checked Then mciSendString("close capture", Nothing, 0, 0)
     End Sub
     Private Sub bcancel_Click(sender As System.Object, e As System.EventArgs) Handles bcancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
