@@ -52,7 +52,7 @@ Public Class duck
     Public Sub New()
         InitializeComponent()
         ' The designer enables Timer1, so movement starts as soon as the form runs.
-        AddHandler Timer1.Tick, AddressOf tmrMoveBall_Tick
+        AddHandler Timer1.Tick, AddressOf Timer1_Tick
     End Sub
 
     Private Sub duck_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -63,7 +63,7 @@ Public Class duck
     ''' KeyPreview lets the form see keys first. Escape closes the form only in preview, and every
     ''' other key is marked handled so no control acts on it.
     ''' </summary>
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub duck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape And preview = True Then
             Me.Close()
         Else
@@ -79,7 +79,7 @@ Public Class duck
         e.Handled = True
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub duck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         'Set some parameters for the game like things you only want set once.
@@ -112,7 +112,7 @@ Public Class duck
         PictureBox1.Location = New Point((sky.ClientSize.Width / 2) - (PictureBox1.Width / 2), (sky.ClientSize.Height / 2) - (PictureBox1.Height / 2))
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub duck_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         ' Every click plays the shot, hit or miss. A shot while the duck falls leaves the fall to Timer2.
         player.Play()
         If dead = True And Not Timer2.Enabled Then
@@ -125,7 +125,7 @@ Public Class duck
     ''' Moves the duck by m_Dx and m_Dy, turning back at each edge of the sky and at the ground, with
     ''' the image that faces its way.
     ''' </summary>
-    Private Sub tmrMoveBall_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
         Dim maxx As Integer = sky.ClientSize.Width - fly.Width
         Dim maxy As Integer = sky.ClientSize.Height - ground.ClientSize.Height - fly.Height
         m_X += m_Dx
@@ -148,7 +148,7 @@ Public Class duck
     ''' <summary>
     ''' The duck is only moved here, so position changes need Invalidate to show.
     ''' </summary>
-    Private Sub Form1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub duck_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
 
         'Move the duck to its new location.
@@ -281,7 +281,7 @@ Public Class duck
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles bttnlock.Click
+    Private Sub bttnlock_Click(sender As System.Object, e As System.EventArgs) Handles bttnlock.Click
         ' Closing is allowed once the screen is unlocked, or at any time in preview.
         If locked = False Or preview = True Then
             Me.Close()

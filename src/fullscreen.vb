@@ -3,7 +3,7 @@ Public Class fullscreen
     Dim sdown As Boolean = False
     Dim mdown As Boolean = False
     Dim hdown As Boolean = False
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnexit.Click
+    Private Sub bttnexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnexit.Click
         Me.Close()
         With acmain
             .WindowState = FormWindowState.Normal
@@ -107,7 +107,7 @@ Public Class fullscreen
         acmain.updatefs()
 
     End Sub
-    Private Sub Button1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles bttnexit.KeyPress
+    Private Sub bttnexit_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles bttnexit.KeyPress
         ' Keys.Enter equals 13, the carriage-return character, so Enter on bttnexit is swallowed.
         If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
@@ -135,14 +135,14 @@ Public Class fullscreen
 
  
 
-    Private Sub Button1_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles bttnexit.PreviewKeyDown
+    Private Sub bttnexit_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles bttnexit.PreviewKeyDown
         Select Case e.KeyCode
             Case Keys.Left, Keys.Up, Keys.Right, Keys.Down, Keys.Space, Keys.Return
                 e.IsInputKey = True
         End Select
     End Sub
 
-    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' The button text is the show/hide state, so both strings must match the designer text
         ' exactly or the click does nothing.
         Dim buttxt As String = Button1.Text

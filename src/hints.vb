@@ -13,7 +13,7 @@ Public Class hints
         My.Settings.Save()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub hints_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim reader As New IO.StreamReader("tips.txt")
 
@@ -96,7 +96,7 @@ Public Class hints
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnnext.Click
+    Private Sub bttnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnnext.Click
         Timer1.Start()
     End Sub
 

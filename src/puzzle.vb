@@ -159,7 +159,7 @@ Public Class puzzle
 
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub puzzle_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'set up images 
         Me.PictureBox1.Image = My.Resources.ResourceManager.GetObject(pimg)
         ' splitit must run first because it sets pheight and pwidth, which size the target grid
@@ -362,7 +362,7 @@ Public Class puzzle
         Me.xx += 1
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnclose.Click
+    Private Sub bttnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnclose.Click
         Me.Close()
         Me.Dispose()
     End Sub
