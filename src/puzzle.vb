@@ -47,9 +47,6 @@ Public Class puzzle
         Dim availPbs As New List(Of PictureBox)
         availPbs.AddRange(Me.pbs)
 
-        Dim remainPb As New List(Of PictureBox)
-
-
         ' Each piece is wrapped in its own panel. pbMouseUp finds a free slot by looking for a
         ' panel with no child.
         ' Each panel is given its cell, where pbMouseUp looks it up with GetControlFromPosition.
@@ -67,58 +64,55 @@ Public Class puzzle
             Me.tblpieces.Controls.Add(pnl, i - 1, 0)
             availPbs.RemoveAt(indx)
         Next
-        remainPb = Nothing
-        availPbs = Nothing
         Return True
 
 
     End Function
 
     Public Sub splitit()
-        Dim nBmp3 As Bitmap
-        Dim rowsplit As Integer
+        Dim pieceBmp As Bitmap
         Dim colsplit As Integer
-        Dim bmp1 As Bitmap = CType(PictureBox1.Image, Bitmap)
-        rowsplit = 2
-        colsplit = 3
+        Dim rowsplit As Integer
+        Dim sourceBmp As Bitmap = CType(PictureBox1.Image, Bitmap)
+        colsplit = 2
+        rowsplit = 3
 
-        ' Width is split by rowsplit (2) and height by colsplit (3), giving a 2-column by 3-row
+        ' Width is split by colsplit (2) and height by rowsplit (3), giving a 2-column by 3-row
         ' grid. Example: a 250x249 image gives 125x83 pieces, and the leftover pixel column is
         ' dropped.
-        Dim bmp3Size As New Size(bmp1.Width \ rowsplit, bmp1.Height \ colsplit)
-        pheight = bmp3Size.Height
-        pwidth = bmp3Size.Width
+        Dim pieceSize As New Size(sourceBmp.Width \ colsplit, sourceBmp.Height \ rowsplit)
+        pheight = pieceSize.Height
+        pwidth = pieceSize.Width
 
         Dim k As Integer = 0
 
         ' The upper bound is rounded down to whole pieces so no partial piece is cut from leftover
         ' pixels.
-        For x As Single = 0 To ((bmp1.Width \ bmp3Size.Width) * bmp3Size.Width - 1) _
-         Step bmp3Size.Width
+        For x As Single = 0 To ((sourceBmp.Width \ pieceSize.Width) * pieceSize.Width - 1) _
+         Step pieceSize.Width
             ' Columns are the outer loop, so k numbers down each column first: Image0-2 form
             ' column 0 and Image3-5 form column 1. The completion check in pbMouseUp depends on
             ' this naming.
-            For y As Single = 0 To ((bmp1.Height \ bmp3Size.Height) * bmp3Size.Height - 1) _
-             Step bmp3Size.Height
+            For y As Single = 0 To ((sourceBmp.Height \ pieceSize.Height) * pieceSize.Height - 1) _
+             Step pieceSize.Height
                 'Define source rectangle
-                Dim sourceRegion As New RectangleF(x, y, bmp3Size.Width, bmp3Size.Height)
+                Dim sourceRegion As New RectangleF(x, y, pieceSize.Width, pieceSize.Height)
                 'Define destination rectangle
-                Dim desRegion As New RectangleF(0, 0, bmp3Size.Width, bmp3Size.Height)
+                Dim desRegion As New RectangleF(0, 0, pieceSize.Width, pieceSize.Height)
                 'Create new bitmap
-                nBmp3 = New Bitmap(bmp3Size.Width, bmp3Size.Height, _
+                pieceBmp = New Bitmap(pieceSize.Width, pieceSize.Height, _
                                 Imaging.PixelFormat.Format32bppArgb)
                 'Create the graphic from the bitmap
-                Dim nGraphic As Graphics = Graphics.FromImage(nBmp3)
+                Dim nGraphic As Graphics = Graphics.FromImage(pieceBmp)
                 'Draw the image
-                nGraphic.DrawImage(bmp1, desRegion, sourceRegion, GraphicsUnit.Pixel)
+                nGraphic.DrawImage(sourceBmp, desRegion, sourceRegion, GraphicsUnit.Pixel)
 
                 Dim pb As New PictureBox
                 pb.Name = "Image" & k
-                pb.Size = New Size(bmp3Size.Width, bmp3Size.Height)
-                pb.Image = nBmp3
+                pb.Size = New Size(pieceSize.Width, pieceSize.Height)
+                pb.Image = pieceBmp
                 pb.Margin = New Padding(0)
                 pb.BackColor = Me.tblpieces.BackColor
-                Dim itm As String = "Image" & k - 1
 
                 pbs.Add(pb)
                 k += 1
@@ -207,21 +201,19 @@ Public Class puzzle
 
         Dim itemFound As Boolean = False
         Dim rowIndex As Integer = 0
-        Dim oldColCount As Integer = 0
-        ' Cell rectangles are built by adding up row heights and column widths. oldRowCount holds
-        ' the x offset and oldColCount the y offset, despite their names.
+        Dim cellTop As Integer = 0
+        ' Cell rectangles are built by adding up row heights and column widths.
         For Each rowheight In Me.table.GetRowHeights
-            Dim oldRowHeight As Integer = rowheight
-            Dim oldColWidth As Integer = 0
-            Dim oldRowCount As Integer = 0
+            Dim colIndex As Integer = 0
+            Dim cellLeft As Integer = 0
             For Each columnWidth In Me.table.GetColumnWidths
 
-                Dim currCellRect As New Rectangle(oldRowCount, oldColCount, columnWidth, oldRowHeight)
+                Dim currCellRect As New Rectangle(cellLeft, cellTop, columnWidth, rowheight)
                 If currCellRect.Contains(Me.table.PointToClient(System.Windows.Forms.Cursor.Position)) Then
                     Dim p As Control
                     ' GetControlFromPosition takes (column, row). A piece already in the cell is
                     ' replaced by a new copy and sent back to the first empty slot in tblpieces.
-                    p = Me.table.GetControlFromPosition(oldColWidth, rowIndex)
+                    p = Me.table.GetControlFromPosition(colIndex, rowIndex)
                     If Not IsNothing(p) Then
                         Me.table.Controls.Remove(p)
                         Dim pb As New PictureBox
@@ -248,9 +240,9 @@ Public Class puzzle
                     ' The dropped piece is put into the cell as a new PictureBox with the same
                     ' name and image, and the dragged one is disposed.
                     Dim oldpb As PictureBox = CType(sender, PictureBox)
-                    Dim newpbnew As New PictureBox
-                    With newpbnew
-                        .BackColor = Me.table.BackColor ' hide pbnew in table
+                    Dim newpb As New PictureBox
+                    With newpb
+                        .BackColor = Me.table.BackColor ' hide newpb in table
                         .AutoSize = True
                         .Margin = New Padding(0)
                         .Name = oldpb.Name
@@ -259,18 +251,18 @@ Public Class puzzle
                         AddHandler .MouseMove, AddressOf pbMouseMove
                         AddHandler .MouseUp, AddressOf pbMouseUp
                     End With
-                    Me.table.Controls.Add(newpbnew, oldColWidth, rowIndex)
+                    Me.table.Controls.Add(newpb, colIndex, rowIndex)
                     oldpb.Dispose()
                     itemFound = True
                     Exit For
                 End If
-                oldRowCount += columnWidth
-                oldColWidth += 1
+                cellLeft += columnWidth
+                colIndex += 1
             Next columnWidth
             If itemFound Then
                 Exit For
             End If
-            oldColCount += rowheight
+            cellTop += rowheight
             rowIndex += 1
         Next rowheight
         ' A drop outside every cell returns the piece to the first empty slot, reset to the
@@ -329,37 +321,37 @@ Public Class puzzle
         End If
 
     End Sub
-    Dim xx As Integer
+    Dim frame As Integer
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Static keeps one copy of the finished picture across ticks, so each sparkle is drawn
         ' over a clean image and not over the previous frame.
-        Static hello As Bitmap = New Bitmap(Me.PictureBox1.Image)
-        ' xx counts frames at 200 ms each. Frame 0 shows sparkle1, frame 1 shows sparkle2, and
+        Static finished As Bitmap = New Bitmap(Me.PictureBox1.Image)
+        ' frame counts frames at 200 ms each. Frame 0 shows sparkle1, frame 1 shows sparkle2, and
         ' frame 2 restores the plain image and stops.
-        If Me.xx = 0 Then
+        If Me.frame = 0 Then
             Dim b As New Bitmap(My.Resources.sparkle1)
             Dim nb As New Bitmap(Me.PictureBox1.Image.Width, Me.PictureBox1.Image.Height)
             Dim g As Graphics = Graphics.FromImage(nb)
-            g.DrawImage(hello, 0, 0)
+            g.DrawImage(finished, 0, 0)
             g.DrawImage(b, 0, 0)
             b.Dispose()
             Me.PictureBox1.Image = nb
             g.Dispose()
-        ElseIf Me.xx = 1 Then
+        ElseIf Me.frame = 1 Then
             Dim b As New Bitmap(My.Resources.sparkle2)
             Dim nb As New Bitmap(Me.PictureBox1.Image.Width, Me.PictureBox1.Image.Height)
             Dim g As Graphics = Graphics.FromImage(nb)
-            g.DrawImage(hello, 0, 0)
+            g.DrawImage(finished, 0, 0)
             g.DrawImage(b, 0, 0)
             b.Dispose()
             Me.PictureBox1.Image = nb
             g.Dispose()
-        Else : Me.PictureBox1.Image = hello
+        Else : Me.PictureBox1.Image = finished
             Me.Timer1.Stop()
             Me.Timer1.Dispose()
         End If
-        Me.xx += 1
+        Me.frame += 1
     End Sub
 
     Private Sub bttnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnclose.Click
