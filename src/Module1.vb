@@ -59,7 +59,7 @@ Module Module1
         Dim nDueTime As Double
         Dim ftFileTime As FILETIME
         Dim lRetVal As Long
-        Dim lTickCount As Long
+        Dim lWaitResult As Long
         Dim sTimerName As String
 
         'Create a unique name for this timer, so that each wait has a timer of its own.
@@ -106,9 +106,9 @@ Module Module1
         Do
             ' Returns either when the timer signals or when new input arrives. For input, DoEvents
             ' handles it and the wait repeats until the timer is signalled.
-            lTickCount = MsgWaitForMultipleObjects(1, hTimer, 0, INFINITE, QS_ALLINPUT)
+            lWaitResult = MsgWaitForMultipleObjects(1, hTimer, 0, INFINITE, QS_ALLINPUT)
             Application.DoEvents()
-        Loop Until lTickCount = WAIT_OBJECT_0
+        Loop Until lWaitResult = WAIT_OBJECT_0
 
         'Clean up and go home
         CloseHandle(hTimer)

@@ -39,7 +39,7 @@ Public Class duck
     Private m_X As Integer
     Private m_Y As Integer
 
-    Dim deadx As Integer
+    Dim deady As Integer
     Dim deadx2 As Integer
     Dim direction As Integer
 
@@ -157,7 +157,7 @@ Public Class duck
             fly.Location = New Point(m_X, m_Y)
         Else
 
-            fly.Location = New Point(fly.Left, deadx)
+            fly.Location = New Point(fly.Left, deady)
         End If
 
     End Sub
@@ -185,7 +185,7 @@ Public Class duck
             graph.Dispose()
             dead = True
             ' The fall starts from the duck's current height.
-            deadx = fly.Location.Y
+            deady = fly.Location.Y
             Timer2.Start()
         End If
     End Sub
@@ -221,7 +221,7 @@ Public Class duck
 
         Else
             ' Falls 10 pixels per tick, and Paint applies the move.
-            deadx = deadx + 10
+            deady = deady + 10
             Me.Invalidate()
         End If
 

@@ -64,16 +64,16 @@ Public Class mag
 
         'Get the ratio of the width and height of the image and multiply by our'
         '  ratio multiplier to get the final ratio of the picture'
-        Dim ZoomButtonX As Single = Me.Width * RatioMultiplier
+        Dim SourceWidth As Single = Me.Width * RatioMultiplier
         ' At the fixed 65 pixel size this gives 65 * 0.25 = 16.25, which is also the source
         ' width and height used when drawing onto the form, a four times enlargement.
-        Dim ZoomButtonY As Single = Me.Height * RatioMultiplier
+        Dim SourceHeight As Single = Me.Height * RatioMultiplier
 
         'The value we will use to add to the current mouse coordinates'
-        Dim OffsetX As Single = ZoomButtonX \ 2
+        Dim OffsetX As Single = SourceWidth \ 2
         ' The \ operator rounds 16.25 to a whole 16 before halving, so the offset is 8 at this
         ' size and the cursor is at the middle of the enlarged area.
-        Dim OffsetY As Single = ZoomButtonY \ 2
+        Dim OffsetY As Single = SourceHeight \ 2
         'END VARIABLES'
         '--------------------------------------------------------------'
 
@@ -108,10 +108,10 @@ Public Class mag
         '--------------------------------------------------------------'
 
         'Get the intptr's for the hdc and dc
-        Dim ipDesktopWindowDC As IntPtr = GetDesktopWindow()
-        ' ipDesktopWindowDC holds a window handle. GetDC on it returns a DC for the whole screen,
+        Dim ipDesktopWindow As IntPtr = GetDesktopWindow()
+        ' ipDesktopWindow holds a window handle. GetDC on it returns a DC for the whole screen,
         ' which must be handed back with ReleaseDC.
-        Dim ipWindowDC As IntPtr = GetDC(ipDesktopWindowDC)
+        Dim ipWindowDC As IntPtr = GetDC(ipDesktopWindow)
         Dim ipBitmapHDC As IntPtr = TheGraphicsToDrawWith.GetHdc
         '--------------------------------------------------------------'
 
@@ -126,13 +126,13 @@ Public Class mag
                SRCCOPY Or CAPTUREBLT Or NOMIRRORBITMAP)
         '--------------------------------------------------------------'
 
-        ReleaseDC(ipDesktopWindowDC.ToInt32, ipWindowDC.ToInt32)
+        ReleaseDC(ipDesktopWindow.ToInt32, ipWindowDC.ToInt32)
         ' The bitmap stays locked while its HDC is out, so this must come before DrawImage reads
         ' the bitmap.
         TheGraphicsToDrawWith.ReleaseHdc(ipBitmapHDC)
         '--------------------------------------------------------------'
 
-        CurrentFormGraphicObject.DrawImage(objBitmap, New Rectangle(0, 0, BmpImageWidth, BmpImageHeight), 0, 0, ZoomButtonX, ZoomButtonY, GraphicsUnit.Pixel)
+        CurrentFormGraphicObject.DrawImage(objBitmap, New Rectangle(0, 0, BmpImageWidth, BmpImageHeight), 0, 0, SourceWidth, SourceHeight, GraphicsUnit.Pixel)
         '--------------------------------------------------------------'
 
         CurrentFormGraphicObject.Dispose()
