@@ -17,16 +17,14 @@ Public Class ColorPicker
         Dim colorList As New List(Of Color)()
         ' System colours are included here and dropped only after sorting.
         For Each curKnownColor As KnownColor In [Enum].GetValues(GetType(KnownColor))
-            Dim curColor As Color = Color.FromKnownColor(curKnownColor)
             colorList.Add(Color.FromKnownColor(curKnownColor))
         Next
 
         Dim cs As New _ColorSorter()
         colorList.Sort(cs)
         For Each curColor As Color In colorList
-            Dim curColor2 As Color = curColor
             ' System colours change with the desktop theme, and Transparent has no visible swatch.
-            If (Not curColor2.IsSystemColor) And curColor2 <> Color.Transparent Then
+            If (Not curColor.IsSystemColor) And curColor <> Color.Transparent Then
                 Me.Items.Add(New ColorInfo(curColor.Name, curColor))
             End If
         Next
@@ -39,15 +37,13 @@ Public Class ColorPicker
 
         Dim colorList As New List(Of Color)()
         For Each curKnownColor As KnownColor In [Enum].GetValues(GetType(KnownColor))
-            Dim curColor As Color = Color.FromKnownColor(curKnownColor)
             colorList.Add(Color.FromKnownColor(curKnownColor))
         Next
 
         Dim cs As New _ColorSorter()
         colorList.Sort(cs)
         For Each curColor As Color In colorList
-            Dim curColor2 As Color = curColor
-            If (Not curColor2.IsSystemColor) And curColor2 <> Color.Transparent Then
+            If (Not curColor.IsSystemColor) And curColor <> Color.Transparent Then
                 Me.Items.Add(New ColorInfo(curColor.Name, curColor))
             End If
         Next
@@ -184,17 +180,14 @@ End Class
 Friend Class _ColorSorter
     Implements IComparer(Of Color)
     Function Compare(ByVal x As Color, ByVal y As Color) As Integer Implements IComparer(Of Color).Compare
-        Dim leftColor As Color = DirectCast(x, Color)
-        Dim rightColor As Color = DirectCast(y, Color)
+        Dim s1 As Single = x.GetSaturation()
+        Dim s2 As Single = y.GetSaturation()
 
-        Dim l1 As Single = leftColor.GetSaturation()
-        Dim l2 As Single = rightColor.GetSaturation()
+        Dim h1 As Single = x.GetHue()
+        Dim h2 As Single = y.GetHue()
 
-        Dim h1 As Single = leftColor.GetHue()
-        Dim h2 As Single = rightColor.GetHue()
-
-        Dim br1 As Single = leftColor.GetBrightness()
-        Dim br2 As Single = rightColor.GetBrightness()
+        Dim br1 As Single = x.GetBrightness()
+        Dim br2 As Single = y.GetBrightness()
 
         ' Greys have hue 0 and saturation 0, so they sort ahead of the reds.
         If h1 < h2 Then
@@ -203,10 +196,10 @@ Friend Class _ColorSorter
             If h1 > h2 Then
                 Return 1
             Else
-                If l1 < l2 Then
+                If s1 < s2 Then
                     Return -1
                 Else
-                    If l1 > l2 Then
+                    If s1 > s2 Then
                         Return 1
                     Else
                         If br1 < br2 Then

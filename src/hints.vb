@@ -35,24 +35,20 @@ Public Class hints
             ' lookup below throw, and the Catch then closes the form.
             tip1 = r.Next(0, tiplist.Count)
 
-            Dim tmp As Label = Label1
-            tmp.Location = New Point(0, 0)
-            tmp.Size = Panel1.ClientSize
-            tmp.Text = tiplist(tip1)
-            tmp = Nothing
+            Label1.Location = New Point(0, 0)
+            Label1.Size = Panel1.ClientSize
+            Label1.Text = tiplist(tip1)
 
             'Seting the next tip.
             nextt = tip1 + 1
             If nextt > (tiplist.Count - 1) Then nextt = 0
 
             'Seting up second label.
-            tmp = Label2
-            tmp.Size = Panel1.ClientSize
+            Label2.Size = Panel1.ClientSize
             ' The second label waits just off the left edge with the following tip, ready to slide
             ' in.
-            tmp.Location = New Point(0 - Label2.Width, 0)
-            tmp.Text = tiplist(nextt)
-            tmp = Nothing
+            Label2.Location = New Point(0 - Label2.Width, 0)
+            Label2.Text = tiplist(nextt)
 
             tip1 = nextt 'So that when user presses b/n, next is next.
 

@@ -169,8 +169,8 @@ Partial Public Class nud : Inherits NumericUpDown
 
     Protected Overrides Sub OnGotFocus(ByVal e As System.EventArgs)
 
-        CType(CType(Me.Controls(1), TextBox), TextBox).SelectAll()
-        HideCaret(CType(CType(Me.Controls(1), TextBox), TextBox).Handle) 'hides caret}
+        CType(Me.Controls(1), TextBox).SelectAll()
+        HideCaret(CType(Me.Controls(1), TextBox).Handle) 'hides caret}
         MyBase.OnGotFocus(e)
     End Sub
 

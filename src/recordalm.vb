@@ -41,9 +41,7 @@ Public Class recordalm
 
             'If the second call failed, then throw an Application exception with the error
             If (sndReturnCapture) Then
-                Dim errMessage As String
-                errMessage = sndReturnCapture.ToString()
-                Throw New System.ApplicationException(errMessage)
+                Throw New System.ApplicationException(sndReturnCapture.ToString())
             End If
 
             'If the code gets this far, modify the "result" label to show recording
@@ -98,9 +96,7 @@ Public Class recordalm
                 If (sndReturnSave <> 0 Or sndReturnClose <> 0) Then
                     Dim sndErr As Integer
                     sndErr = If(sndReturnSave <> 0, sndReturnSave, sndReturnClose)
-                    Dim errMessage As String
-                    errMessage = sndErr.ToString()
-                    Throw New System.ApplicationException(errMessage)
+                    Throw New System.ApplicationException(sndErr.ToString())
                 End If
 
                 'If the code gets this far and the prevoius call did not fail
@@ -126,7 +122,7 @@ Public Class recordalm
             bstop.Enabled = True
             ' A new player is built on each click so it loads the file as last saved. Play returns
             ' at once, which lets Stop interrupt it.
-            player = New SoundPlayer((recfilename))
+            player = New SoundPlayer(recfilename)
             player.Play()
         Catch exp As Exception
             'If any exception is thrown, shwo a messagebox
