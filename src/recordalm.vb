@@ -11,13 +11,13 @@ Public Class recordalm
     ''' Raises an exception when GetShortPathName returns 0 instead of returning an empty path.
     ''' </summary>
     Private Function ConvertLongPathToShort(ByVal longPathName As String) As String
-        ' 1. Setup the arguments for the API call
+        ' Setup the arguments for the API call
         Dim shortPathName As New StringBuilder(1024)
-        ' 2. Call the API
+        ' Call the API
         Dim apiReturn As Integer = GetShortPathName(longPathName, shortPathName, 1024)
-        ' 3. Check for a success and then return
+        ' Check for a success and then return
         If apiReturn <> 0 Then Return shortPathName.ToString()
-        ' 4. Throw an exception if we did not get a return
+        ' Throw an exception if we did not get a return
         Throw New Exception("Failed to return a short path")
     End Function
     Private WithEvents player As New SoundPlayer()
@@ -82,11 +82,11 @@ Public Class recordalm
 
                 ' MCI splits its command string on spaces, so the path is wrapped in quotes to
                 ' keep a folder or file name that contains spaces as one argument.
-                Dim shortpath As String = """" + recfilename + """"
+                Dim quotedpath As String = """" + recfilename + """"
 
                 ' Save - MCI saves to the current directory (My Documents)
                 Dim sndReturnSave As Integer
-                sndReturnSave = mciSendString("save capture " + shortpath, Nothing, 0, 0)
+                sndReturnSave = mciSendString("save capture " + quotedpath, Nothing, 0, 0)
 
                 ' Close - used to close the MCI instance
                 Dim sndReturnClose As Integer
